@@ -1,0 +1,6 @@
+Public Class 顧客メンテ
+
+    Private Sub 終了_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了.Click
+        Me.Close()
+    End Sub
+End Class
