@@ -97,7 +97,6 @@ Public Class 伝票プレピュー
         '保存した情報をもとに当該位置にプリントする'
         g.DrawString("○", New Font("ＭＳ 明朝", 18), Brushes.Black, x11 / 10, y11 / 10)
 
-        g.Dispose()
 
     End Sub
 
@@ -634,6 +633,5 @@ Public Class 伝票プレピュー
             g.DrawString(Microsoft.VisualBasic.Mid(str_s, moji_s, 1), New Font("ＭＳ 明朝", 12), Brushes.Black, all_x + x0 + x1 + x2 + x3 + (moji_s - 1) * x3_pit, all_y + y0 + y1 * 7)
         Next
 
-        g.Dispose()
     End Sub
 End Class

@@ -53,4 +53,15 @@ Public Module 準備
         If Not IO.Directory.Exists(d) Then Return 0
         Return IO.Directory.GetFiles(d, "*.pdf").Length
     End Function
+
+    ''' <summary>
+    ''' PDF が n 枚になるまで待つ (20 秒まで)
+    ''' </summary>
+    Public Sub 待つ(ByVal n As Integer)
+        For i As Integer = 1 To 100
+            If 印刷数() >= n Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.Equal(n, 印刷数())
+    End Sub
 End Module
