@@ -5,10 +5,23 @@ Public Class DataSet1
     Inherits System.Data.DataSet
 
     Public Sub New()
-        Tables.Add("steel")
-        Tables.Add("shouhin")
-        Tables.Add("kokyaku")
-        ' 売上は伝票画面が行を足して書き込むので列を決めておく
+        With Tables.Add("steel").Columns
+            .Add("code")
+            .Add("x座標")
+            .Add("y座標")
+            .Add("koumoku")
+            .Add("font_n")
+            .Add("font_s")
+        End With
+        With Tables.Add("shouhin").Columns
+            .Add("code")
+            .Add("name")
+            .Add("tanka", GetType(Integer))
+        End With
+        With Tables.Add("kokyaku").Columns
+            .Add("code")
+            .Add("name")
+        End With
         With Tables.Add("uriage").Columns
             .Add("no")
             .Add("gyo", GetType(Integer))

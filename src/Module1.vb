@@ -34,4 +34,50 @@ Module Module1
     Public x4 As Double = 42
     Public y0 As Double = 50.5
     Public y1 As Double = 8
+
+    ''' <summary>
+    ''' 表の変更を一つのトランザクションで書く。どこかで断られたら何も書かず、データベースのメッセージを出す。
+    ''' </summary>
+    Public Function 一括保存(ByVal da As OleDbDataAdapter, ByVal ds As DataSet, ByVal table As String) As Boolean
+        Dim cn As OleDbConnection = da.InsertCommand.Connection
+        Dim tr As OleDbTransaction
+        Dim c As OleDbCommand
+
+        cn.Open()
+        tr = cn.BeginTransaction()
+        For Each c In New OleDbCommand() {da.InsertCommand, da.UpdateCommand, da.DeleteCommand}
+            If Not c Is Nothing Then c.Transaction = tr
+        Next
+        Try
+            ' 失敗したときに行の変更が残るように、確定は書き終えてから
+            da.AcceptChangesDuringUpdate = False
+            da.Update(ds, table)
+            tr.Commit()
+            ds.Tables(table).AcceptChanges()
+            一括保存 = True
+        Catch ex As Exception
+            tr.Rollback()
+            MessageBox.Show(ex.Message)
+            一括保存 = False
+        End Try
+        cn.Close()
+    End Function
+
+    ''' <summary>
+    ''' スタンプ (steel の 1～5 行) をそれぞれの位置 (mm) とフォントで、全体移動 dx, dy を足して描く。
+    ''' 住所flg が切れていれば住所 (1 行)、telflg が切れていれば TEL と FAX (2, 3 行) は描かない。
+    ''' </summary>
+    Public Sub スタンプ描画(ByVal g As Graphics, ByVal steel As DataTable, ByVal dx As Double, ByVal dy As Double)
+        Dim r As DataRow
+        For Each r In steel.Rows
+            If r("code") = "0" Then Continue For
+            If r("code") = "1" And Not 印刷オプション_住所flg Then Continue For
+            If (r("code") = "2" Or r("code") = "3") And Not 印刷オプション_telflg Then Continue For
+            x座標 = Val(r("x座標"))
+            y座標 = Val(r("y座標"))
+            font_name = r("font_n")
+            font_size = Val(r("font_s"))
+            g.DrawString(r("koumoku") & "", New Font(font_name, font_size), Brushes.Black, dx + x座標, dy + y座標)
+        Next
+    End Sub
 End Module

@@ -19,10 +19,10 @@ Public Module 準備
         照会(IO.File.ReadAllText("data.sql"))
         メッセージ.Clear()
         準備.答え = 答え
-        If 時計 Is Nothing Then
-            時計 = New Timer With {.Interval = 200}
-            時計.Start()
-        End If
+        ' タイマーはテストのスレッドごとに作り直す
+        If 時計 IsNot Nothing Then 時計.Dispose()
+        時計 = New Timer With {.Interval = 200}
+        時計.Start()
     End Sub
 
     Private Sub 時計_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles 時計.Tick
