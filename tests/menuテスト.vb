@@ -30,14 +30,13 @@ Public Class menuテスト
         IO.File.WriteAllText("steel.txt", DateTime.Today.AddDays(-21) & ",0")
         Dim m As New 伝八君.menu
         m.Show()
-        Application.DoEvents()
         Assert.Equal(2, メッセージ.Count)
         Assert.Contains("終了します", メッセージ(1))
         Assert.False(m.Visible)
     End Sub
 
     <Fact>
-    Public Sub ボタンで各画面が開く()
+    Public Sub ボタンで各画面が開き終了で終わる()
         新規()
         Dim m As New 伝八君.menu
         m.Show()

@@ -17,8 +17,16 @@ Public Module 準備
         IO.File.Delete("steel.txt")
         IO.File.Delete("data.mdb")
         照会(IO.File.ReadAllText("data.sql"))
+        印刷オプション_伝票flg = True
+        印刷オプション_日付flg = True
+        印刷オプション_合計flg = True
+        印刷オプション_telflg = True
+        印刷オプション_住所flg = True
         メッセージ.Clear()
         準備.答え = 答え
+        ' Windows Forms は使い捨てのスレッドで始める。Application.Exit の終了の知らせは
+        ' 最初のスレッドに届くので、後のテストのメッセージボックスを閉じない
+        If 時計 Is Nothing Then 別スレッド(Sub() Call New Form().Show())
         ' タイマーはテストのスレッドごとに作り直す
         If 時計 IsNot Nothing Then 時計.Dispose()
         時計 = New Timer With {.Interval = 200}
@@ -63,5 +71,44 @@ Public Module 準備
             Threading.Thread.Sleep(200)
         Next
         Assert.Equal(n, 印刷数())
+    End Sub
+
+    ''' <summary>
+    ''' ボタンで印刷し、出た PDF の文字を語ごとの位置つきで返す (pdftotext -bbox)
+    ''' </summary>
+    Public Function 印刷して読む(ByVal b As Button) As String
+        Dim d As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF"
+        Dim n As Integer = 印刷数()
+        Dim before As String() = If(n = 0, New String() {}, IO.Directory.GetFiles(d, "*.pdf"))
+        b.PerformClick()
+        待つ(n + 1)
+        Threading.Thread.Sleep(500)
+        Dim f As String = IO.Directory.GetFiles(d, "*.pdf").Except(before).First()
+        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return p.StandardOutput.ReadToEnd()
+    End Function
+
+    ''' <summary>
+    ''' 印字した語の左端 (pt)
+    ''' </summary>
+    Public Function 左端(ByVal pdf As String, ByVal word As String) As Double
+        Return Val(Text.RegularExpressions.Regex.Match(pdf, "xMin=""([\d.]+)""[^>]*>" & word & "<").Groups(1).Value)
+    End Function
+
+    ''' <summary>
+    ''' 別のスレッドで動かし、例外はこちらへ投げ直す
+    ''' </summary>
+    Public Sub 別スレッド(ByVal body As Action)
+        Dim err As Exception = Nothing
+        Dim th As New Threading.Thread(Sub()
+                                           Try
+                                               body()
+                                           Catch ex As Exception
+                                               err = ex
+                                           End Try
+                                       End Sub)
+        th.Start()
+        th.Join()
+        If err IsNot Nothing Then Throw err
     End Sub
 End Module
