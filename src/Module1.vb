@@ -39,7 +39,7 @@ Module Module1
     ''' 表の変更を一つのトランザクションで書く。どこかで断られたら何も書かず、データベースのメッセージを出す。
     ''' </summary>
     Public Function 一括保存(ByVal da As OleDbDataAdapter, ByVal ds As DataSet, ByVal table As String) As Boolean
-        Dim cn As OleDbConnection = da.InsertCommand.Connection
+        Dim cn As OleDbConnection = If(da.UpdateCommand, da.InsertCommand).Connection
         Dim tr As OleDbTransaction
         Dim c As OleDbCommand
 
