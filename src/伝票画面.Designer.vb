@@ -101,6 +101,7 @@ Partial Class 伝票画面
         '
         '日付
         '
+        Me.日付.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.日付.Location = New System.Drawing.Point(260, 12)
         Me.日付.Name = "日付"
         Me.日付.Size = New System.Drawing.Size(140, 19)

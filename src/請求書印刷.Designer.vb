@@ -80,6 +80,7 @@ Partial Class 請求書印刷
         '
         '期間自
         '
+        Me.期間自.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.期間自.Location = New System.Drawing.Point(60, 42)
         Me.期間自.Name = "期間自"
         Me.期間自.Size = New System.Drawing.Size(140, 19)
@@ -87,6 +88,7 @@ Partial Class 請求書印刷
         '
         '期間至
         '
+        Me.期間至.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.期間至.Location = New System.Drawing.Point(230, 42)
         Me.期間至.Name = "期間至"
         Me.期間至.Size = New System.Drawing.Size(140, 19)
