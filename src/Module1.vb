@@ -38,7 +38,7 @@ Module Module1
     ''' <summary>
     ''' 表の変更を一つのトランザクションで書く。どこかで断られたら何も書かず、データベースのメッセージを出す。
     ''' </summary>
-    Public Function 一括保存(ByVal da As OleDbDataAdapter, ByVal ds As DataSet, ByVal table As String) As Boolean
+    Public Sub 一括保存(ByVal da As OleDbDataAdapter, ByVal ds As DataSet, ByVal table As String)
         Dim cn As OleDbConnection = If(da.UpdateCommand, da.InsertCommand).Connection
         Dim tr As OleDbTransaction
         Dim c As OleDbCommand
@@ -54,14 +54,12 @@ Module Module1
             da.Update(ds, table)
             tr.Commit()
             ds.Tables(table).AcceptChanges()
-            一括保存 = True
         Catch ex As Exception
             tr.Rollback()
             MessageBox.Show(ex.Message)
-            一括保存 = False
         End Try
         cn.Close()
-    End Function
+    End Sub
 
     ''' <summary>
     ''' スタンプ (steel の 1～5 行) をそれぞれの位置 (mm) とフォントで、全体移動 dx, dy を足して描く。
