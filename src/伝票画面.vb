@@ -4,10 +4,11 @@ Public Class 伝票画面
         d1_shouhin.Fill(DataSet11, "shouhin")
         d1_kokyaku.Fill(DataSet11, "kokyaku")
 
-        '商品と顧客の一覧は読み込んでからつなぐ
-        商品.DataSource = DataSet11.shouhin
-        商品.DisplayMember = "name"
-        商品.ValueMember = "code"
+        '商品は名前で選ぶ (セルには選んだ名前が入る)。顧客の一覧は読み込んでからつなぐ
+        Dim r As DataRow
+        For Each r In DataSet11.shouhin.Rows
+            商品.Items.Add(r("name"))
+        Next
         顧客.DataSource = DataSet11.kokyaku
         顧客.DisplayMember = "name"
         顧客.ValueMember = "code"
@@ -42,7 +43,7 @@ Public Class 伝票画面
 
         Select Case e.ColumnIndex
             Case 0
-                行.Cells(2).Value = 商品行(行.Cells(0).Value)("tanka")
+                If Not 商品行(行.Cells(0).Value & "") Is Nothing Then 行.Cells(2).Value = 商品行(行.Cells(0).Value & "")("tanka")
             Case 1, 2
                 行.Cells(3).Value = Val(行.Cells(1).Value & "") * Val(行.Cells(2).Value & "")
             Case 3
@@ -54,12 +55,24 @@ Public Class 伝票画面
     End Sub
 
     ''' <summary>
-    ''' 商品コードの行 (商品メンテの一覧から)
+    ''' キーを表と商品のコンボに届ける (Windows では元から届く)。Mono ではコンボにフォーカスが移らず ↓ が行の移動になり、
+    ''' ボタンを押した後は表をクリックしてもキーがボタンに行く。
     ''' </summary>
-    Private Function 商品行(ByVal code As String) As DataRow
+    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
+        If TypeOf e.Control Is ComboBox Then Me.BeginInvoke(New MethodInvoker(AddressOf e.Control.Focus))
+    End Sub
+
+    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDown
+        DataGridView1.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' 商品名の行 (商品メンテの一覧から)。ないときは Nothing
+    ''' </summary>
+    Private Function 商品行(ByVal name As String) As DataRow
         Dim r As DataRow
         For Each r In DataSet11.shouhin.Rows
-            If r("code") = code Then Return r
+            If r("name") & "" = name Then Return r
         Next
         Return Nothing
     End Function
@@ -78,9 +91,9 @@ Public Class 伝票画面
         DataSet11.uriage.Clear()
         For i = 0 To 6
             With DataGridView1.Rows(i)
-                If .Cells(0).Value Is Nothing Then Continue For
+                If .Cells(0).Value & "" = "" Then Continue For
                 DataSet11.uriage.Rows.Add(伝票No.Text, i + 1, 日付.Value.ToString("yyyy/MM/dd"), 顧客.SelectedValue, 件名.Text, _
-                    .Cells(0).Value, Val(.Cells(1).Value & ""), Val(.Cells(2).Value & ""), Val(.Cells(3).Value & ""), .Cells(4).Value)
+                    商品行(.Cells(0).Value)("code"), Val(.Cells(1).Value & ""), Val(.Cells(2).Value & ""), Val(.Cells(3).Value & ""), .Cells(4).Value)
             End With
         Next
         一括保存(d1_uriage, DataSet11, "uriage")
@@ -123,8 +136,8 @@ Public Class 伝票画面
         ' 行 n は y0 + y1 * n
         For gyo = 0 To 6
             With DataGridView1.Rows(gyo)
-                If .Cells(0).Value Is Nothing Then Continue For
-                g.DrawString(商品行(.Cells(0).Value)("name"), New Font("ＭＳ 明朝", 12), Brushes.Black, all_x + x0, all_y + y0 + y1 * gyo)
+                If .Cells(0).Value & "" = "" Then Continue For
+                g.DrawString(.Cells(0).Value, New Font("ＭＳ 明朝", 12), Brushes.Black, all_x + x0, all_y + y0 + y1 * gyo)
                 g.DrawString(Microsoft.VisualBasic.Right("          " & .Cells(1).Value, 7), New Font("ＭＳ 明朝", 12), Brushes.Black, all_x + x0 + x1, all_y + y0 + y1 * gyo)
                 g.DrawString(Microsoft.VisualBasic.Right("          " & .Cells(2).Value, 7), New Font("ＭＳ 明朝", 12), Brushes.Black, all_x + x0 + x1 + x2, all_y + y0 + y1 * gyo)
                 金額印字(g, .Cells(3).Value, y0 + y1 * gyo)

@@ -1,7 +1,8 @@
 Public Class 伝票画面テスト
 
     ''' <summary>
-    ''' 商品 2 つと顧客 2 人の入った data.mdb で、12345 の伝票を 2 行入れた画面
+    ''' 商品 2 つと顧客 2 人の入った data.mdb で、12345 の伝票を 2 行入れた画面。
+    ''' 商品は一覧から選んだときと同じく、セルに名前が入る。
     ''' </summary>
     Public Shared Function 入力() As 伝票画面
         照会("INSERT INTO shouhin VALUES ('001', 'ＱＰマヨネーズ500G', 298), ('002', '牛乳', 198)")
@@ -11,9 +12,9 @@ Public Class 伝票画面テスト
         f.伝票No.Text = "12345"
         f.顧客.SelectedValue = "K1"
         f.件名.Text = "延長保育分"
-        f.DataGridView1.Rows(0).Cells(0).Value = "001"
+        f.DataGridView1.Rows(0).Cells(0).Value = f.商品.Items(0)
         f.DataGridView1.Rows(0).Cells(1).Value = "12"
-        f.DataGridView1.Rows(2).Cells(0).Value = "002"
+        f.DataGridView1.Rows(2).Cells(0).Value = f.商品.Items(1)
         f.DataGridView1.Rows(2).Cells(1).Value = "2"
         f.DataGridView1.Rows(2).Cells(4).Value = "配達済"
         Return f
@@ -23,16 +24,36 @@ Public Class 伝票画面テスト
     Public Sub 商品を選ぶと単価と金額と合計が出る()
         新規()
         Dim f As 伝票画面 = 入力()
+        Assert.Equal("ＱＰマヨネーズ500G", f.DataGridView1.Rows(0).Cells(0).Value)
         Assert.Equal(298, f.DataGridView1.Rows(0).Cells(2).Value)
+        ' 空で確定した行はそのまま
+        f.DataGridView1.Rows(1).Cells(0).Value = ""
+        Assert.Null(f.DataGridView1.Rows(1).Cells(2).Value)
         Assert.Equal(3576.0, f.DataGridView1.Rows(0).Cells(3).Value)
         f.DataGridView1.Rows(2).Cells(2).Value = "200"
         Assert.Equal("3976", f.合計.Text)
     End Sub
 
     <Fact>
+    Public Sub 保存の後も表をクリックするとキーが表と商品のコンボに届く()
+        新規()
+        Dim f As 伝票画面 = 入力()
+        f.保存.Focus()
+        Dim r As Rectangle = f.DataGridView1.GetCellDisplayRectangle(1, 1, False)
+        GetType(DataGridView).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DataGridView1, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+        Application.DoEvents()
+        Assert.True(f.DataGridView1.Focused)
+        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(0)
+        f.DataGridView1.BeginEdit(True)
+        Application.DoEvents()
+        Assert.True(f.DataGridView1.EditingControl.Focused)
+    End Sub
+
+    <Fact>
     Public Sub 保存で行ごとに書き同じ伝票Noは断る()
         新規()
         Dim f As 伝票画面 = 入力()
+        f.DataGridView1.Rows(1).Cells(0).Value = ""
         f.保存.PerformClick()
         Dim t As DataTable = 照会("SELECT * FROM uriage ORDER BY gyo")
         Assert.Equal("12345 1 " & Today.ToString("yyyy/MM/dd") & " K1 延長保育分 001 12 298 3576 ", String.Join(" ", t.Rows(0).ItemArray))
@@ -45,7 +66,7 @@ Public Class 伝票画面テスト
         f = New 伝票画面
         f.Show()
         f.伝票No.Text = "12346"
-        f.DataGridView1.Rows(0).Cells(0).Value = "001"
+        f.DataGridView1.Rows(0).Cells(0).Value = "ＱＰマヨネーズ500G"
         f.保存.PerformClick()
         Assert.Equal(3, メッセージ.Count)
         Assert.Equal(2, 照会("SELECT * FROM uriage").Rows.Count)
