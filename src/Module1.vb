@@ -62,6 +62,20 @@ Module Module1
     End Sub
 
     ''' <summary>
+    ''' 表に空の行を足し、その行のコードのセルから入力を始める (Mono では '*' の行が空の行を表に残すので、こちらで足す)。
+    ''' </summary>
+    Public Sub 行追加(ByVal grid As DataGridView, ByVal table As DataTable)
+        Dim r As DataRow = table.NewRow()
+        Dim g As DataGridViewRow
+        table.Rows.Add(r)
+        For Each g In grid.Rows
+            If g.DataBoundItem.Row Is r Then grid.CurrentCell = g.Cells(0)
+        Next
+        grid.Focus()
+        grid.BeginEdit(True)
+    End Sub
+
+    ''' <summary>
     ''' スタンプ (steel の 1～5 行) をそれぞれの位置 (mm) とフォントで、全体移動 dx, dy を足して描く。
     ''' 住所flg が切れていれば住所 (1 行)、telflg が切れていれば TEL と FAX (2, 3 行) は描かない。
     ''' </summary>

@@ -18,6 +18,7 @@ Partial Class 商品メンテ
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.追加 = New System.Windows.Forms.Button
         Me.保存 = New System.Windows.Forms.Button
         Me.終了 = New System.Windows.Forms.Button
         Me.OleDbn1 = New System.Data.OleDb.OleDbConnection
@@ -33,10 +34,20 @@ Partial Class 商品メンテ
         '
         'DataGridView1
         '
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.Location = New System.Drawing.Point(12, 12)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.Size = New System.Drawing.Size(460, 300)
         Me.DataGridView1.TabIndex = 0
+        '
+        '追加
+        '
+        Me.追加.Location = New System.Drawing.Point(160, 324)
+        Me.追加.Name = "追加"
+        Me.追加.Size = New System.Drawing.Size(100, 23)
+        Me.追加.TabIndex = 3
+        Me.追加.Text = "追加"
+        Me.追加.UseVisualStyleBackColor = True
         '
         '保存
         '
@@ -102,6 +113,7 @@ Partial Class 商品メンテ
         Me.ClientSize = New System.Drawing.Size(484, 359)
         Me.Controls.Add(Me.終了)
         Me.Controls.Add(Me.保存)
+        Me.Controls.Add(Me.追加)
         Me.Controls.Add(Me.DataGridView1)
         Me.Name = "商品メンテ"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -112,6 +124,7 @@ Partial Class 商品メンテ
 
     End Sub
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents 追加 As System.Windows.Forms.Button
     Friend WithEvents 保存 As System.Windows.Forms.Button
     Friend WithEvents 終了 As System.Windows.Forms.Button
     Friend WithEvents OleDbn1 As System.Data.OleDb.OleDbConnection

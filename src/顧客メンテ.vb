@@ -7,6 +7,17 @@ Public Class 顧客メンテ
         DataGridView1.Columns("name").HeaderText = "顧客名"
     End Sub
 
+    Private Sub 追加_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 追加.Click
+        行追加(DataGridView1, DataSet11.kokyaku)
+    End Sub
+
+    ''' <summary>
+    ''' ボタンを押した後も、表をクリックすればキーが表に届くように (Mono ではボタンに行ったままになる)
+    ''' </summary>
+    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDown
+        DataGridView1.Focus()
+    End Sub
+
     Private Sub 保存_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 保存.Click
         Me.BindingContext(DataSet11.kokyaku).EndCurrentEdit()
         一括保存(d1_kokyaku, DataSet11, "kokyaku")

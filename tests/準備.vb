@@ -96,6 +96,15 @@ Public Module 準備
     End Function
 
     ''' <summary>
+    ''' 表のセル (列, 行) をマウスで押したときの表の処理を走らせる
+    ''' </summary>
+    Public Sub クリック(ByVal grid As DataGridView, ByVal col As Integer, ByVal row As Integer)
+        Dim r As Rectangle = grid.GetCellDisplayRectangle(col, row, False)
+        GetType(DataGridView).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
     ''' 別のスレッドで動かし、例外はこちらへ投げ直す
     ''' </summary>
     Public Sub 別スレッド(ByVal body As Action)
