@@ -57,6 +57,7 @@ Public Class 伝票プレピュー
         '印刷のテストをして、当該位置に印字する'
         PrintDocument3.Print()
 
+        PictureBox1.Image.Dispose()
         PictureBox1.Image = Image.FromFile("denpyo.jpg")
         ' The screen mark is fixed at 95.5 / 24 mm on the bitmap. It does not follow x11/y11, so
         ' it is a reference point for the next moves.
@@ -108,6 +109,7 @@ Public Class 伝票プレピュー
         X12 = 0
         Y12 = 0
 
+        PictureBox1.Image.Dispose()
         PictureBox1.Image = Image.FromFile("denpyo.jpg")
         Dim g As Graphics = Graphics.FromImage(PictureBox1.Image) '伝票用紙'
         g.PageUnit = GraphicsUnit.Millimeter
@@ -137,6 +139,7 @@ Public Class 伝票プレピュー
         If Me.Button6.Enabled = True Then
             ' 表示2 does not reload the image, so it must be reloaded here first or earlier drawings
             ' stay on it.
+            PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromFile("denpyo.jpg")
             all_x = all_x
             all_y -= 0.1
@@ -156,6 +159,7 @@ Public Class 伝票プレピュー
         X12 += 1
         x11 -= 1
         If Me.Button6.Enabled = True Then
+            PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromFile("denpyo.jpg")
             all_x += 0.1
             all_y = all_y
@@ -174,6 +178,7 @@ Public Class 伝票プレピュー
         y11 -= 1
 
         If Me.Button6.Enabled = True Then
+            PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromFile("denpyo.jpg")
             all_x = all_x
             all_y += 0.1
@@ -191,6 +196,7 @@ Public Class 伝票プレピュー
         x11 += 1
 
         If Me.Button6.Enabled = True Then
+            PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromFile("denpyo.jpg")
             all_x -= 0.1
             all_y = all_y
@@ -214,7 +220,7 @@ Public Class 伝票プレピュー
         ' marks already drawn stay.
         Dim g As Graphics = Graphics.FromImage(PictureBox1.Image) '伝票用紙'
         g.PageUnit = GraphicsUnit.Millimeter
-        g.DrawString("←", New Font("ＭＳ 明朝", 54), Brushes.White, 105, 18)
+        g.DrawString("←", New Font("ＭＳ 明朝", 54), Brushes.White, 101.5, 18)
 
         PictureBox1.Image = PictureBox1.Image
         g.Dispose()
@@ -261,16 +267,18 @@ Public Class 伝票プレピュー
             ' After a save, the screen is redrawn in whichever mode is active. The test-mark
             ' branch also clears the step counters.
             If Me.Button6.Enabled = True Then
+                PictureBox1.Image.Dispose()
                 PictureBox1.Image = Image.FromFile("denpyo.jpg")
                 表示2()
             Else
 
+                PictureBox1.Image.Dispose()
                 PictureBox1.Image = Image.FromFile("denpyo.jpg")
                 Dim g As Graphics = Graphics.FromImage(PictureBox1.Image) '伝票用紙'
                 g.PageUnit = GraphicsUnit.Millimeter
 
-                g.DrawString("○", New Font("ＭＳ 明朝", 18), Brushes.Black, 99, 24)
-                g.DrawString("←", New Font("ＭＳ 明朝", 54), Brushes.Red, 105, 18)
+                g.DrawString("○", New Font("ＭＳ 明朝", 18), Brushes.Black, 95.5, 24)
+                g.DrawString("←", New Font("ＭＳ 明朝", 54), Brushes.Red, 101.5, 18)
 
 
                 PictureBox1.Image = PictureBox1.Image
@@ -305,6 +313,7 @@ Public Class 伝票プレピュー
     ''' point shows the distance. For example, X12 = 5 puts the black mark at 96.0 mm.
     ''' </summary>
     Private Sub 表示1()
+        PictureBox1.Image.Dispose()
         PictureBox1.Image = Image.FromFile("denpyo.jpg")
         Dim g As Graphics = Graphics.FromImage(PictureBox1.Image) '伝票用紙'
         g.PageUnit = GraphicsUnit.Millimeter
@@ -468,6 +477,7 @@ Public Class 伝票プレピュー
         TextBox2.Text = 0
 
 
+        PictureBox1.Image.Dispose()
         PictureBox1.Image = Image.FromFile("denpyo.jpg")
 
         表示2()
@@ -481,6 +491,7 @@ Public Class 伝票プレピュー
         '印刷のテストをして、当該位置に印字する'
         PrintDocument4.Print()
 
+        PictureBox1.Image.Dispose()
         PictureBox1.Image = Image.FromFile("denpyo.jpg")
 
         ' This reset must come after Print(). PrintPage has just overwritten all_x/all_y with the

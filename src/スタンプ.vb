@@ -23,6 +23,7 @@ Public Class スタンプ
     ''' 伝票プレピューの 表示2 と同じく、伝票の絵にスタンプを描く。
     ''' </summary>
     Private Sub 表示2()
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Image.FromFile("denpyo.jpg")
         Dim g As Graphics = Graphics.FromImage(PictureBox1.Image) '伝票用紙'
         g.PageUnit = GraphicsUnit.Millimeter
