@@ -41,7 +41,7 @@ Partial Class 伝票プレピュー
         Me.Button6 = New System.Windows.Forms.Button
         Me.PrintDocument4 = New System.Drawing.Printing.PrintDocument
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
-        Me.OleDbn1 = New System.Data.OleDb.OleDbConnection
+        Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection
         Me.OleDbInsertCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbUpdateCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbDeleteCommand1 = New System.Data.OleDb.OleDbCommand
@@ -238,30 +238,30 @@ Partial Class 伝票プレピュー
         'OleDbSelectCommand1
         '
         Me.OleDbSelectCommand1.CommandText = "SELECT          code, x座標, y座標, koumoku, font_n, font_s" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "FROM            steel"
-        Me.OleDbSelectCommand1.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand1.Connection = Me.OleDbConnection1
         '
-        'OleDbn1
+        'OleDbConnection1
         '
-        Me.OleDbn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
+        Me.OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
             "urity Info=True"
         '
         'OleDbInsertCommand1
         '
         Me.OleDbInsertCommand1.CommandText = "INSERT INTO `steel` (`code`, `x座標`, `y座標`, `koumoku`, `font_n`, `font_s`) VALUE" & _
             "S (?, ?, ?, ?, ?, ?)"
-        Me.OleDbInsertCommand1.Connection = Me.OleDbn1
+        Me.OleDbInsertCommand1.Connection = Me.OleDbConnection1
         Me.OleDbInsertCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("code", System.Data.OleDb.OleDbType.VarWChar, 0, "code"), New System.Data.OleDb.OleDbParameter("x座標", System.Data.OleDb.OleDbType.VarWChar, 0, "x座標"), New System.Data.OleDb.OleDbParameter("y座標", System.Data.OleDb.OleDbType.VarWChar, 0, "y座標"), New System.Data.OleDb.OleDbParameter("koumoku", System.Data.OleDb.OleDbType.VarWChar, 0, "koumoku"), New System.Data.OleDb.OleDbParameter("font_n", System.Data.OleDb.OleDbType.VarWChar, 0, "font_n"), New System.Data.OleDb.OleDbParameter("font_s", System.Data.OleDb.OleDbType.VarWChar, 0, "font_s")})
         '
         'OleDbUpdateCommand1
         '
         Me.OleDbUpdateCommand1.CommandText = resources.GetString("OleDbUpdateCommand1.CommandText")
-        Me.OleDbUpdateCommand1.Connection = Me.OleDbn1
+        Me.OleDbUpdateCommand1.Connection = Me.OleDbConnection1
         Me.OleDbUpdateCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("code", System.Data.OleDb.OleDbType.VarWChar, 0, "code"), New System.Data.OleDb.OleDbParameter("x座標", System.Data.OleDb.OleDbType.VarWChar, 0, "x座標"), New System.Data.OleDb.OleDbParameter("y座標", System.Data.OleDb.OleDbType.VarWChar, 0, "y座標"), New System.Data.OleDb.OleDbParameter("koumoku", System.Data.OleDb.OleDbType.VarWChar, 0, "koumoku"), New System.Data.OleDb.OleDbParameter("font_n", System.Data.OleDb.OleDbType.VarWChar, 0, "font_n"), New System.Data.OleDb.OleDbParameter("font_s", System.Data.OleDb.OleDbType.VarWChar, 0, "font_s"), New System.Data.OleDb.OleDbParameter("Original_code", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "code", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_x座標", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "x座標", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_x座標", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "x座標", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_y座標", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "y座標", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_y座標", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "y座標", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_koumoku", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "koumoku", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_koumoku", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "koumoku", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_font_n", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "font_n", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_font_n", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "font_n", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_font_s", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "font_s", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_font_s", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "font_s", System.Data.DataRowVersion.Original, Nothing)})
         '
         'OleDbDeleteCommand1
         '
         Me.OleDbDeleteCommand1.CommandText = resources.GetString("OleDbDeleteCommand1.CommandText")
-        Me.OleDbDeleteCommand1.Connection = Me.OleDbn1
+        Me.OleDbDeleteCommand1.Connection = Me.OleDbConnection1
         Me.OleDbDeleteCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("Original_code", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "code", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_x座標", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "x座標", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_x座標", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "x座標", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_y座標", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "y座標", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_y座標", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "y座標", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_koumoku", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "koumoku", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_koumoku", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "koumoku", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_font_n", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "font_n", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_font_n", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "font_n", System.Data.DataRowVersion.Original, Nothing), New System.Data.OleDb.OleDbParameter("IsNull_font_s", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "font_s", System.Data.DataRowVersion.Original, True, Nothing), New System.Data.OleDb.OleDbParameter("Original_font_s", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "font_s", System.Data.DataRowVersion.Original, Nothing)})
         '
         'd1_steel
@@ -369,7 +369,7 @@ Partial Class 伝票プレピュー
     Friend WithEvents Button6 As System.Windows.Forms.Button
     Friend WithEvents PrintDocument4 As System.Drawing.Printing.PrintDocument
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
-    Friend WithEvents OleDbn1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand

@@ -23,7 +23,7 @@ Partial Class スタンプ
         Me.表示 = New System.Windows.Forms.Button
         Me.保存 = New System.Windows.Forms.Button
         Me.終了 = New System.Windows.Forms.Button
-        Me.OleDbn1 = New System.Data.OleDb.OleDbConnection
+        Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbUpdateCommand1 = New System.Data.OleDb.OleDbCommand
         Me.d1_steel = New System.Data.OleDb.OleDbDataAdapter
@@ -84,20 +84,20 @@ Partial Class スタンプ
         Me.終了.Text = "終了"
         Me.終了.UseVisualStyleBackColor = True
         '
-        'OleDbn1
+        'OleDbConnection1
         '
-        Me.OleDbn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
+        Me.OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
             "urity Info=True"
         '
         'OleDbSelectCommand1
         '
         Me.OleDbSelectCommand1.CommandText = "SELECT code, x座標, y座標, koumoku, font_n, font_s FROM steel ORDER BY code"
-        Me.OleDbSelectCommand1.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand1.Connection = Me.OleDbConnection1
         '
         'OleDbUpdateCommand1
         '
         Me.OleDbUpdateCommand1.CommandText = "UPDATE `steel` SET `x座標` = ?, `y座標` = ?, `koumoku` = ?, `font_n` = ?, `font_s` = ? WHERE (`code` = ?)"
-        Me.OleDbUpdateCommand1.Connection = Me.OleDbn1
+        Me.OleDbUpdateCommand1.Connection = Me.OleDbConnection1
         Me.OleDbUpdateCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("x座標", System.Data.OleDb.OleDbType.VarWChar, 0, "x座標"), New System.Data.OleDb.OleDbParameter("y座標", System.Data.OleDb.OleDbType.VarWChar, 0, "y座標"), New System.Data.OleDb.OleDbParameter("koumoku", System.Data.OleDb.OleDbType.VarWChar, 0, "koumoku"), New System.Data.OleDb.OleDbParameter("font_n", System.Data.OleDb.OleDbType.VarWChar, 0, "font_n"), New System.Data.OleDb.OleDbParameter("font_s", System.Data.OleDb.OleDbType.VarWChar, 0, "font_s"), New System.Data.OleDb.OleDbParameter("Original_code", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "code", System.Data.DataRowVersion.Original, Nothing)})
         '
         'd1_steel
@@ -136,7 +136,7 @@ Partial Class スタンプ
     Friend WithEvents 表示 As System.Windows.Forms.Button
     Friend WithEvents 保存 As System.Windows.Forms.Button
     Friend WithEvents 終了 As System.Windows.Forms.Button
-    Friend WithEvents OleDbn1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents d1_steel As System.Data.OleDb.OleDbDataAdapter

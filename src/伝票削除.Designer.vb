@@ -20,7 +20,7 @@ Partial Class 伝票削除
         Me.DataGridView1 = New System.Windows.Forms.DataGridView
         Me.削除 = New System.Windows.Forms.Button
         Me.終了 = New System.Windows.Forms.Button
-        Me.OleDbn1 = New System.Data.OleDb.OleDbConnection
+        Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbDeleteCommand1 = New System.Data.OleDb.OleDbCommand
         Me.d1_denpyo = New System.Data.OleDb.OleDbDataAdapter
@@ -57,20 +57,20 @@ Partial Class 伝票削除
         Me.終了.Text = "終了"
         Me.終了.UseVisualStyleBackColor = True
         '
-        'OleDbn1
+        'OleDbConnection1
         '
-        Me.OleDbn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
+        Me.OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
             "urity Info=True"
         '
         'OleDbSelectCommand1
         '
         Me.OleDbSelectCommand1.CommandText = "SELECT u.no AS 伝票No, u.hiduke AS 日付, k.name AS 顧客, u.kenmei AS 件名, SUM(u.kingaku) AS 金額 FROM uriage AS u LEFT JOIN kokyaku AS k ON u.kokyaku = k.code GROUP BY u.no, u.hiduke, k.name, u.kenmei ORDER BY u.no"
-        Me.OleDbSelectCommand1.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand1.Connection = Me.OleDbConnection1
         '
         'OleDbDeleteCommand1
         '
         Me.OleDbDeleteCommand1.CommandText = "DELETE FROM `uriage` WHERE (`no` = ?)"
-        Me.OleDbDeleteCommand1.Connection = Me.OleDbn1
+        Me.OleDbDeleteCommand1.Connection = Me.OleDbConnection1
         Me.OleDbDeleteCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("no", System.Data.OleDb.OleDbType.VarWChar, 0, "no")})
         '
         'd1_denpyo
@@ -95,7 +95,7 @@ Partial Class 伝票削除
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents 削除 As System.Windows.Forms.Button
     Friend WithEvents 終了 As System.Windows.Forms.Button
-    Friend WithEvents OleDbn1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents d1_denpyo As System.Data.OleDb.OleDbDataAdapter

@@ -22,9 +22,9 @@ Public Class 伝票削除
 
         If [rem] = System.Windows.Forms.DialogResult.Yes Then
             OleDbDeleteCommand1.Parameters(0).Value = DataGridView1.CurrentRow.Cells(0).Value
-            OleDbn1.Open()
+            OleDbConnection1.Open()
             OleDbDeleteCommand1.ExecuteNonQuery()
-            OleDbn1.Close()
+            OleDbConnection1.Close()
 
             一覧.Clear()
             d1_denpyo.Fill(一覧)

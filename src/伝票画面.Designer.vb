@@ -42,7 +42,7 @@ Partial Class 伝票画面
         Me.印刷 = New System.Windows.Forms.Button
         Me.終了 = New System.Windows.Forms.Button
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument
-        Me.OleDbn1 = New System.Data.OleDb.OleDbConnection
+        Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbSelectCommand2 = New System.Data.OleDb.OleDbCommand
         Me.OleDbSelectCommand3 = New System.Data.OleDb.OleDbCommand
@@ -239,30 +239,30 @@ Partial Class 伝票画面
         Me.終了.Text = "終了"
         Me.終了.UseVisualStyleBackColor = True
         '
-        'OleDbn1
+        'OleDbConnection1
         '
-        Me.OleDbn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
+        Me.OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
             "urity Info=True"
         '
         'OleDbSelectCommand1
         '
         Me.OleDbSelectCommand1.CommandText = "SELECT code, x座標, y座標, koumoku, font_n, font_s FROM steel ORDER BY code"
-        Me.OleDbSelectCommand1.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand1.Connection = Me.OleDbConnection1
         '
         'OleDbSelectCommand2
         '
         Me.OleDbSelectCommand2.CommandText = "SELECT code, name, tanka FROM shouhin ORDER BY code"
-        Me.OleDbSelectCommand2.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand2.Connection = Me.OleDbConnection1
         '
         'OleDbSelectCommand3
         '
         Me.OleDbSelectCommand3.CommandText = "SELECT code, name FROM kokyaku ORDER BY code"
-        Me.OleDbSelectCommand3.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand3.Connection = Me.OleDbConnection1
         '
         'OleDbInsertCommand1
         '
         Me.OleDbInsertCommand1.CommandText = "INSERT INTO `uriage` (`no`, `gyo`, `hiduke`, `kokyaku`, `kenmei`, `shouhin`, `suuryou`, `tanka`, `kingaku`, `bikou`) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
-        Me.OleDbInsertCommand1.Connection = Me.OleDbn1
+        Me.OleDbInsertCommand1.Connection = Me.OleDbConnection1
         Me.OleDbInsertCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("no", System.Data.OleDb.OleDbType.VarWChar, 0, "no"), New System.Data.OleDb.OleDbParameter("gyo", System.Data.OleDb.OleDbType.[Integer], 0, "gyo"), New System.Data.OleDb.OleDbParameter("hiduke", System.Data.OleDb.OleDbType.VarWChar, 0, "hiduke"), New System.Data.OleDb.OleDbParameter("kokyaku", System.Data.OleDb.OleDbType.VarWChar, 0, "kokyaku"), New System.Data.OleDb.OleDbParameter("kenmei", System.Data.OleDb.OleDbType.VarWChar, 0, "kenmei"), New System.Data.OleDb.OleDbParameter("shouhin", System.Data.OleDb.OleDbType.VarWChar, 0, "shouhin"), New System.Data.OleDb.OleDbParameter("suuryou", System.Data.OleDb.OleDbType.[Integer], 0, "suuryou"), New System.Data.OleDb.OleDbParameter("tanka", System.Data.OleDb.OleDbType.[Integer], 0, "tanka"), New System.Data.OleDb.OleDbParameter("kingaku", System.Data.OleDb.OleDbType.[Integer], 0, "kingaku"), New System.Data.OleDb.OleDbParameter("bikou", System.Data.OleDb.OleDbType.VarWChar, 0, "bikou")})
         '
         'd1_steel
@@ -343,7 +343,7 @@ Partial Class 伝票画面
     Friend WithEvents 印刷 As System.Windows.Forms.Button
     Friend WithEvents 終了 As System.Windows.Forms.Button
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
-    Friend WithEvents OleDbn1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbSelectCommand3 As System.Data.OleDb.OleDbCommand

@@ -21,7 +21,7 @@ Partial Class 商品メンテ
         Me.追加 = New System.Windows.Forms.Button
         Me.保存 = New System.Windows.Forms.Button
         Me.終了 = New System.Windows.Forms.Button
-        Me.OleDbn1 = New System.Data.OleDb.OleDbConnection
+        Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbInsertCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbUpdateCommand1 = New System.Data.OleDb.OleDbCommand
@@ -67,32 +67,32 @@ Partial Class 商品メンテ
         Me.終了.Text = "終了"
         Me.終了.UseVisualStyleBackColor = True
         '
-        'OleDbn1
+        'OleDbConnection1
         '
-        Me.OleDbn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
+        Me.OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
             "urity Info=True"
         '
         'OleDbSelectCommand1
         '
         Me.OleDbSelectCommand1.CommandText = "SELECT code, name, tanka FROM shouhin ORDER BY code"
-        Me.OleDbSelectCommand1.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand1.Connection = Me.OleDbConnection1
         '
         'OleDbInsertCommand1
         '
         Me.OleDbInsertCommand1.CommandText = "INSERT INTO `shouhin` (`code`, `name`, `tanka`) VALUES (?, ?, ?)"
-        Me.OleDbInsertCommand1.Connection = Me.OleDbn1
+        Me.OleDbInsertCommand1.Connection = Me.OleDbConnection1
         Me.OleDbInsertCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("code", System.Data.OleDb.OleDbType.VarWChar, 0, "code"), New System.Data.OleDb.OleDbParameter("name", System.Data.OleDb.OleDbType.VarWChar, 0, "name"), New System.Data.OleDb.OleDbParameter("tanka", System.Data.OleDb.OleDbType.[Integer], 0, "tanka")})
         '
         'OleDbUpdateCommand1
         '
         Me.OleDbUpdateCommand1.CommandText = "UPDATE `shouhin` SET `code` = ?, `name` = ?, `tanka` = ? WHERE (`code` = ?)"
-        Me.OleDbUpdateCommand1.Connection = Me.OleDbn1
+        Me.OleDbUpdateCommand1.Connection = Me.OleDbConnection1
         Me.OleDbUpdateCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("code", System.Data.OleDb.OleDbType.VarWChar, 0, "code"), New System.Data.OleDb.OleDbParameter("name", System.Data.OleDb.OleDbType.VarWChar, 0, "name"), New System.Data.OleDb.OleDbParameter("tanka", System.Data.OleDb.OleDbType.[Integer], 0, "tanka"), New System.Data.OleDb.OleDbParameter("Original_code", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "code", System.Data.DataRowVersion.Original, Nothing)})
         '
         'OleDbDeleteCommand1
         '
         Me.OleDbDeleteCommand1.CommandText = "DELETE FROM `shouhin` WHERE (`code` = ?)"
-        Me.OleDbDeleteCommand1.Connection = Me.OleDbn1
+        Me.OleDbDeleteCommand1.Connection = Me.OleDbConnection1
         Me.OleDbDeleteCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("Original_code", System.Data.OleDb.OleDbType.VarWChar, 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "code", System.Data.DataRowVersion.Original, Nothing)})
         '
         'd1_shouhin
@@ -127,7 +127,7 @@ Partial Class 商品メンテ
     Friend WithEvents 追加 As System.Windows.Forms.Button
     Friend WithEvents 保存 As System.Windows.Forms.Button
     Friend WithEvents 終了 As System.Windows.Forms.Button
-    Friend WithEvents OleDbn1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand

@@ -30,7 +30,7 @@ Partial Class 請求書印刷
         Me.印刷 = New System.Windows.Forms.Button
         Me.終了 = New System.Windows.Forms.Button
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument
-        Me.OleDbn1 = New System.Data.OleDb.OleDbConnection
+        Me.OleDbConnection1 = New System.Data.OleDb.OleDbConnection
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand
         Me.OleDbSelectCommand2 = New System.Data.OleDb.OleDbCommand
         Me.OleDbSelectCommand3 = New System.Data.OleDb.OleDbCommand
@@ -140,25 +140,25 @@ Partial Class 請求書印刷
         Me.終了.Text = "終了"
         Me.終了.UseVisualStyleBackColor = True
         '
-        'OleDbn1
+        'OleDbConnection1
         '
-        Me.OleDbn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
+        Me.OleDbConnection1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\data.mdb;Persist Sec" & _
             "urity Info=True"
         '
         'OleDbSelectCommand1
         '
         Me.OleDbSelectCommand1.CommandText = "SELECT code, x座標, y座標, koumoku, font_n, font_s FROM steel ORDER BY code"
-        Me.OleDbSelectCommand1.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand1.Connection = Me.OleDbConnection1
         '
         'OleDbSelectCommand2
         '
         Me.OleDbSelectCommand2.CommandText = "SELECT code, name FROM kokyaku ORDER BY code"
-        Me.OleDbSelectCommand2.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand2.Connection = Me.OleDbConnection1
         '
         'OleDbSelectCommand3
         '
         Me.OleDbSelectCommand3.CommandText = "SELECT hiduke AS 日付, no AS 伝票No, kenmei AS 件名, SUM(kingaku) AS 金額 FROM uriage WHERE kokyaku = ? AND hiduke >= ? AND hiduke <= ? GROUP BY hiduke, no, kenmei ORDER BY hiduke, no"
-        Me.OleDbSelectCommand3.Connection = Me.OleDbn1
+        Me.OleDbSelectCommand3.Connection = Me.OleDbConnection1
         Me.OleDbSelectCommand3.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("kokyaku", System.Data.OleDb.OleDbType.VarWChar, 0, "kokyaku"), New System.Data.OleDb.OleDbParameter("hiduke1", System.Data.OleDb.OleDbType.VarWChar, 0, "hiduke"), New System.Data.OleDb.OleDbParameter("hiduke2", System.Data.OleDb.OleDbType.VarWChar, 0, "hiduke")})
         '
         'd1_steel
@@ -216,7 +216,7 @@ Partial Class 請求書印刷
     Friend WithEvents 印刷 As System.Windows.Forms.Button
     Friend WithEvents 終了 As System.Windows.Forms.Button
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
-    Friend WithEvents OleDbn1 As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbConnection1 As System.Data.OleDb.OleDbConnection
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbSelectCommand3 As System.Data.OleDb.OleDbCommand
