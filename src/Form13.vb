@@ -340,9 +340,7 @@ Public Class 伝票プレピュー
         Dim str_s As String
         Dim str_k As String
 
-        Dim pb1 As PictureBox
-        pb1 = PictureBox1
-        g = Graphics.FromImage(pb1.Image)
+        g = Graphics.FromImage(PictureBox1.Image)
         g.PageUnit = GraphicsUnit.Millimeter
 
         ' These screen offsets are separate from those in PrintDocument4_PrintPage. A layout
@@ -456,8 +454,7 @@ Public Class 伝票プレピュー
             g.DrawString(Microsoft.VisualBasic.Mid(str_s, moji_s, 1), New Font("ＭＳ 明朝", 12), Brushes.Black, all_x + x0 + x1 + x2 + x3 + (moji_s - 1) * x3_pit, all_y + y0 + y1 * 7)
         Next
 
-        pb1.Image = pb1.Image
-        pb1 = Nothing
+        PictureBox1.Image = PictureBox1.Image
         g.Dispose()
 
     End Sub
