@@ -235,13 +235,13 @@ Public Class 伝票プレピュー
     End Sub
 
     Private Sub 保存ボタン_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 保存ボタン.Click
-        Dim [rem] As DialogResult = _
+        Dim result As DialogResult = _
         MessageBox.Show(Me, _
     "保存してよろしいですか？", "保存画面", _
    MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
     MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign)
 
-        If [rem] = System.Windows.Forms.DialogResult.Yes Then
+        If result = System.Windows.Forms.DialogResult.Yes Then
 
             ' Worked example: x11 = 1005 gives (990 - 1005) / 10 * -1 = 1.5 mm. The database keeps
             ' mm while Text3 shows tenths.

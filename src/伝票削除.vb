@@ -14,13 +14,13 @@ Public Class 伝票削除
     Private Sub 削除_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 削除.Click
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
 
-        Dim [rem] As DialogResult = _
+        Dim result As DialogResult = _
         MessageBox.Show(Me, _
     "伝票No " & DataGridView1.CurrentRow.Cells(0).Value & " を削除してよろしいですか？", "削除画面", _
    MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
     MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign)
 
-        If [rem] = System.Windows.Forms.DialogResult.Yes Then
+        If result = System.Windows.Forms.DialogResult.Yes Then
             OleDbDeleteCommand1.Parameters(0).Value = DataGridView1.CurrentRow.Cells(0).Value
             OleDbConnection1.Open()
             OleDbDeleteCommand1.ExecuteNonQuery()
