@@ -38,7 +38,7 @@ Public Class menu
 
             Dim words() As String = Split(text2, ",")
             ' The file must hold a comma. The date is parsed with the current culture, the same
-            ' culture that wrote it at 293 and 348.
+            ' culture that wrote it below and in ok_Click.
             steel1_date = DateTime.Parse(words(0))
             steel1_key = words(1)
 
